@@ -246,9 +246,10 @@ Namespace BaiqiSoft.BarcodeControl
             End Set
         End Property
 
-        ''' <summary>Opens the page in the user's browser; nothing is bought or unlocked by it.</summary>
+        ''' <summary>Opens the page in the user's browser; nothing is bought or unlocked by it. Mono's
+        ''' Process.Start(url) finds xdg-open here but does not run it, so the stand-in runs it itself.</summary>
         Public Shared Sub OpenWebLink(url As String)
-            Process.Start(url)
+            Process.Start(New ProcessStartInfo("xdg-open", """" & url & """") With {.UseShellExecute = False})
         End Sub
 
         Public Sub AboutBox()
@@ -324,10 +325,14 @@ Namespace BaiqiSoft.BarcodeControl
                 Do While c < cols AndAlso sym.Modules(0, c)
                     c += 1
                 Loop
-                Dim barHeight As Single = height
-                If sym.Heights IsNot Nothing Then barHeight = height * sym.Heights(start)
+                Dim barTop As Single = top, barHeight As Single = height
                 If sym.Guards IsNot Nothing AndAlso Not sym.Guards(start) Then barHeight = height - _guardHeight
-                FillCells(g, brush, left + start * moduleWidth, top + height - barHeight, (c - start) * moduleWidth, barHeight)
+                If sym.Heights IsNot Nothing Then
+                    ' Postnet's short bars stand on the same line as the tall ones.
+                    barHeight = height * sym.Heights(start)
+                    barTop = top + height - barHeight
+                End If
+                FillCells(g, brush, left + start * moduleWidth, barTop, (c - start) * moduleWidth, barHeight)
             Loop
         End Sub
 

@@ -178,11 +178,14 @@ Namespace BaiqiSoft.BarcodeControl
                 Case CodeType.PDF417
                     sym.Encode(text, BarcodeFormat.PDF_417, EncodeHintType.ERROR_CORRECTION, CInt(view.PDF417ErrorCorrectionLevel))
                     sym.Is2D = True
-                Case CodeType.QRCode, CodeType.Aztec, CodeType.DataMatrix
-                    sym.Encode(text, If(view.CodeType = CodeType.QRCode, BarcodeFormat.QR_CODE, If(view.CodeType = CodeType.Aztec, BarcodeFormat.AZTEC, BarcodeFormat.DATA_MATRIX)))
+                Case CodeType.QRCode, CodeType.Aztec
+                    sym.Encode(text, If(view.CodeType = CodeType.QRCode, BarcodeFormat.QR_CODE, BarcodeFormat.AZTEC))
                     sym.Is2D = True
-                Case CodeType.GS1DataMatrix, CodeType.GS1QRCode
-                    sym.Encode(text, If(view.CodeType = CodeType.GS1QRCode, BarcodeFormat.QR_CODE, BarcodeFormat.DATA_MATRIX), EncodeHintType.GS1_FORMAT, True)
+                Case CodeType.DataMatrix, CodeType.GS1DataMatrix
+                    sym.Encode(text, BarcodeFormat.DATA_MATRIX, EncodeHintType.DATA_MATRIX_SHAPE, Datamatrix.Encoder.SymbolShapeHint.FORCE_SQUARE, EncodeHintType.GS1_FORMAT, view.CodeType = CodeType.GS1DataMatrix)
+                    sym.Is2D = True
+                Case CodeType.GS1QRCode
+                    sym.Encode(text, BarcodeFormat.QR_CODE, EncodeHintType.GS1_FORMAT, True)
                     sym.Is2D = True
                 Case CodeType.MicroQRCode
                     Using data As QRCoder.QRCodeData = QRCoder.QRCodeGenerator.GenerateMicroQrCode(text, QRCoder.QRCodeGenerator.ECCLevel.L, -1)
@@ -234,9 +237,12 @@ Namespace BaiqiSoft.BarcodeControl
             Return sym
         End Function
 
-        Private Sub Encode(text As String, format As BarcodeFormat, Optional hint As EncodeHintType = EncodeHintType.MARGIN, Optional value As Object = 0)
+        ' hintsAndValues: pairs of an EncodeHintType and its value.
+        Private Sub Encode(text As String, format As BarcodeFormat, ParamArray hintsAndValues() As Object)
             Dim hints As New Dictionary(Of EncodeHintType, Object) From {{EncodeHintType.MARGIN, 0}}
-            hints(hint) = value
+            For i As Integer = 0 To hintsAndValues.Length - 1 Step 2
+                hints(CType(hintsAndValues(i), EncodeHintType)) = hintsAndValues(i + 1)
+            Next
             Dim matrix As Common.BitMatrix = New MultiFormatWriter().encode(text, format, 0, 0, hints)
             Modules = New Boolean(matrix.Height - 1, matrix.Width - 1) {}
             For r As Integer = 0 To matrix.Height - 1
