@@ -98,11 +98,11 @@ Namespace BaiqiSoft.BarcodeControl
                 Case CodeType.Code128A, CodeType.Code128B, CodeType.Code128C
                     sym.Encode(text, BarcodeFormat.CODE_128, EncodeHintType.FORCE_CODE_SET, view.CodeType.ToString().Substring(7))
                 Case CodeType.UCCEAN128, CodeType.GS1_128
-                    sym.Encode(text, BarcodeFormat.CODE_128, EncodeHintType.GS1_FORMAT, True)
+                    sym.Encode(Gs1Data(text, ChrW(&HF1)), BarcodeFormat.CODE_128, EncodeHintType.GS1_FORMAT, True)
                 Case CodeType.UCCEAN14, CodeType.SSCC18
                     Dim ai As String = If(view.CodeType = CodeType.UCCEAN14, "(01)", "(00)")
                     sym.Caption = ai & WithGs1Check(text, If(view.CodeType = CodeType.UCCEAN14, 14, 18))
-                    sym.Encode(sym.Caption, BarcodeFormat.CODE_128, EncodeHintType.GS1_FORMAT, True)
+                    sym.Encode(Gs1Data(sym.Caption, ChrW(&HF1)), BarcodeFormat.CODE_128, EncodeHintType.GS1_FORMAT, True)
                 Case CodeType.Interleaved2of5
                     sym.Caption = If(view.CheckSum, WithGs1Check(text, text.Length + 1), text)
                     sym.Encode(sym.Caption, BarcodeFormat.ITF)
@@ -182,13 +182,14 @@ Namespace BaiqiSoft.BarcodeControl
                     sym.Encode(text, If(view.CodeType = CodeType.QRCode, BarcodeFormat.QR_CODE, BarcodeFormat.AZTEC))
                     sym.Is2D = True
                 Case CodeType.DataMatrix, CodeType.GS1DataMatrix
-                    sym.Encode(text, BarcodeFormat.DATA_MATRIX, EncodeHintType.DATA_MATRIX_SHAPE, Datamatrix.Encoder.SymbolShapeHint.FORCE_SQUARE, EncodeHintType.GS1_FORMAT, view.CodeType = CodeType.GS1DataMatrix)
+                    Dim gs1 As Boolean = view.CodeType = CodeType.GS1DataMatrix
+                    sym.Encode(If(gs1, Gs1Data(text, ChrW(29)), text), BarcodeFormat.DATA_MATRIX, EncodeHintType.DATA_MATRIX_SHAPE, Datamatrix.Encoder.SymbolShapeHint.FORCE_SQUARE, EncodeHintType.GS1_FORMAT, gs1)
                     sym.Is2D = True
                 Case CodeType.GS1QRCode
-                    sym.Encode(text, BarcodeFormat.QR_CODE, EncodeHintType.GS1_FORMAT, True)
+                    sym.Encode(Gs1Data(text, ChrW(29)), BarcodeFormat.QR_CODE, EncodeHintType.GS1_FORMAT, True)
                     sym.Is2D = True
                 Case CodeType.MicroQRCode
-                    Using data As QRCoder.QRCodeData = QRCoder.QRCodeGenerator.GenerateMicroQrCode(text, QRCoder.QRCodeGenerator.ECCLevel.L, -1)
+                    Using data As QRCoder.QRCodeData = QRCoder.QRCodeGenerator.GenerateMicroQrCode(text, QRCoder.QRCodeGenerator.ECCLevel.Default, -1)
                         sym.Modules = New Boolean(data.ModuleMatrix.Count - 1, data.ModuleMatrix(0).Length - 1) {}
                         For r As Integer = 0 To data.ModuleMatrix.Count - 1
                             For c As Integer = 0 To data.ModuleMatrix(r).Length - 1
@@ -281,6 +282,13 @@ Namespace BaiqiSoft.BarcodeControl
                 If ch < "0"c OrElse ch > "9"c Then Throw New ArgumentException(name & " encodes only digits: '" & ch & "' is not one.")
             Next
         End Sub
+
+        ' "(01)...(17)..." as GS1 element strings: the AIs without brackets, and the separator (FNC1 or GS)
+        ' before each AI after the first, so that a variable-length field ends where the next AI begins.
+        Private Shared Function Gs1Data(text As String, separator As Char) As String
+            If Not text.StartsWith("(") Then Return text
+            Return text.Substring(1).Replace(")", "").Replace("("c, separator)
+        End Function
 
         ' Appends the GS1 mod 10 check digit (weights 3 and 1 from the right) when the digits are
         ' one short of the full length; otherwise the encoder judges the text as it is.
