@@ -27,7 +27,9 @@ Friend Class frmDllSample
             view.CodeType = CodeType.Code128Auto
             view.Text = Me.txtBarcodeText.Text
             view.Size = Me.picBarcode.ClientSize
-            view.BarcodeWidth = view.Width - 20
+            ' A quiet zone wide enough for a scanner on each side of the bars.
+            view.MarginLeft = 20
+            view.BarcodeWidth = view.Width - 40
             view.BarcodeHeight = view.Height - 20
             Dim bmp As New Bitmap(view.Width, view.Height)
             view.DrawToBitmap(bmp, New Rectangle(0, 0, view.Width, view.Height))
