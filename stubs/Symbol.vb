@@ -121,7 +121,7 @@ Namespace BaiqiSoft.BarcodeControl
                         data &= Code11Check(data, 10)
                         If text.Length >= 10 Then data &= Code11Check(data, 9)
                     End If
-                    sym.Caption = If(view.ShowStartStopChar, "*" & data & "*", data)
+                    sym.Caption = data
                     Dim widths As New Text.StringBuilder()
                     For Each ch As Char In "*" & data & "*"
                         widths.Append(Code11(Code11Chars.IndexOf(ch)).Replace("n", "1").Replace("w", "2")).Append("1")

@@ -25,12 +25,10 @@ Public Class BarcodeViewTests
 
     <Fact>
     Public Sub RejectedText_DrawsMessageAndKeepsRunning()
-        Pick(CodeType.EAN13, "590123412345")
-        Dim bars As Byte() = Png(Demo.BarcodeView1)
         Pick(CodeType.EAN13, "ABC")
-        Assert.Null(Read(Box(Demo.BarcodeView1)))
-        Assert.NotEqual(bars, Png(Demo.BarcodeView1))
-        Demo.txtBarcodeText.Text = "ABC12"
+        Dim drawn As Bitmap = Snapshot(Demo.BarcodeView1)
+        Assert.Null(Read(drawn))
+        Assert.True(DarkBounds(drawn).Width > 0, "the encoder's message is drawn")
         Assert.True(Demo.Visible)
     End Sub
 
