@@ -58,9 +58,7 @@ Namespace BaiqiSoft.BarcodeControl
                     If view.ShowIndicator Then sym.Caption &= " >"
                 Case CodeType.Code39, CodeType.Code39Extended
                     Dim data As String = If(view.CodeType = CodeType.Code39, text, Code39FullAscii(text))
-                    For Each ch As Char In data
-                        If Code39Chars.IndexOf(ch) < 0 Then Throw New ArgumentException("Code 39 encodes only 0-9, A-Z, space and - . $ / + %: '" & ch & "' is not one of them.")
-                    Next
+                    RequireIn(data, Code39Chars, "Code 39")
                     If view.CheckSum Then
                         Dim sum As Integer = 0
                         For Each ch As Char In data
@@ -72,17 +70,11 @@ Namespace BaiqiSoft.BarcodeControl
                     sym.Encode(data, BarcodeFormat.CODE_39)
                     If view.ShowStartStopChar Then sym.Caption = "*" & sym.Caption & "*"
                 Case CodeType.Code93, CodeType.Code93Extended
-                    If view.CodeType = CodeType.Code93 Then
-                        For Each ch As Char In text
-                            If Code39Chars.IndexOf(ch) < 0 Then Throw New ArgumentException("Code 93 encodes only 0-9, A-Z, space and - . $ / + %: '" & ch & "' is not one of them.")
-                        Next
-                    End If
+                    If view.CodeType = CodeType.Code93 Then RequireIn(text, Code39Chars, "Code 93")
                     sym.Encode(text, BarcodeFormat.CODE_93)
                 Case CodeType.Codabar
                     Dim data As String = text.ToUpperInvariant()
-                    For Each ch As Char In data
-                        If CodabarChars.IndexOf(ch) < 0 OrElse CodabarChars.IndexOf(ch) > 15 Then Throw New ArgumentException("Codabar encodes only 0-9 and - $ : / . +: '" & ch & "' is not one of them.")
-                    Next
+                    RequireIn(data, CodabarChars.Substring(0, 16), "Codabar")
                     If view.CheckSum Then
                         ' Mod 16 over the start "A", the data and the stop "B".
                         Dim sum As Integer = CodabarChars.IndexOf("A"c) + CodabarChars.IndexOf("B"c)
@@ -113,9 +105,7 @@ Namespace BaiqiSoft.BarcodeControl
                     sym.Caption = If(view.CheckSum, text & LuhnCheck(text), text)
                     sym.Encode(sym.Caption, BarcodeFormat.MSI)
                 Case CodeType.Code11
-                    For Each ch As Char In text
-                        If Code11Chars.IndexOf(ch) < 0 OrElse ch = "*"c Then Throw New ArgumentException("Code 11 encodes only 0-9 and -: '" & ch & "' is not one of them.")
-                    Next
+                    RequireIn(text, "0123456789-", "Code 11")
                     Dim data As String = text
                     If view.CheckSum Then
                         data &= Code11Check(data, 10)
@@ -278,8 +268,12 @@ Namespace BaiqiSoft.BarcodeControl
 
         Private Shared Sub RequireDigits(text As String, name As String)
             If text.Length = 0 Then Throw New ArgumentException(name & " needs digits.")
+            RequireIn(text, "0123456789", name)
+        End Sub
+
+        Private Shared Sub RequireIn(text As String, allowed As String, name As String)
             For Each ch As Char In text
-                If ch < "0"c OrElse ch > "9"c Then Throw New ArgumentException(name & " encodes only digits: '" & ch & "' is not one.")
+                If allowed.IndexOf(ch) < 0 Then Throw New ArgumentException(name & " encodes only " & allowed & ": '" & ch & "' is not one of them.")
             Next
         End Sub
 
