@@ -62,10 +62,12 @@ Friend Class frmDemo
 
         ' cboFontName is a DropDownList, so the FontName assigned further down selects an entry
         ' only if it matches an installed family name.
-        Dim listFF() As FontFamily = (New System.Drawing.Text.InstalledFontCollection).Families()
-        For i As Integer = 0 To listFF.Length - 1
-            Me.cboFontName.Items.Add(listFF(i).Name)
-        Next
+        Using fonts As New System.Drawing.Text.InstalledFontCollection
+            Dim listFF() As FontFamily = fonts.Families()
+            For i As Integer = 0 To listFF.Length - 1
+                Me.cboFontName.Items.Add(listFF(i).Name)
+            Next
+        End Using
 
         ' This adds 68 sizes, 5 to 72 inclusive. The box is editable, so other values can still be
         ' typed.
@@ -161,9 +163,10 @@ Friend Class frmDemo
     ''' All font handlers share this same body, so a change here must be repeated in the other five.
     ''' </summary>
     Private Sub cboFontSize_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboFontSize.SelectedIndexChanged
-        ' Convert.ToSingle throws FormatException when non-numeric text is typed into the editable
-        ' size box.
-        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Convert.ToSingle(Me.cboFontSize.Text) > 0) Then
+        ' Non-numeric text typed into the editable size box, or a lone minus sign, leaves the font as
+        ' it is.
+        Dim fontSize As Single
+        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Single.TryParse(Me.cboFontSize.Text, fontSize) AndAlso fontSize > 0) Then
             ' Bold and italic combine as flags. For example, both checked gives Bold Or Italic.
             Dim fs As System.Drawing.FontStyle = FontStyle.Regular
             If (Me.bt_FontBold.Checked) Then
@@ -172,12 +175,13 @@ Friend Class frmDemo
             If (Me.bt_FontItalic.Checked) Then
                 fs = fs Or FontStyle.Italic
             End If
-            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, Convert.ToSingle(Me.cboFontSize.Text), fs)
+            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, fontSize, fs)
         End If
     End Sub
 
     Private Sub cboFontSize_TextChanged(sender As Object, e As EventArgs) Handles cboFontSize.TextChanged
-        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Convert.ToSingle(Me.cboFontSize.Text) > 0) Then
+        Dim fontSize As Single
+        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Single.TryParse(Me.cboFontSize.Text, fontSize) AndAlso fontSize > 0) Then
             Dim fs As System.Drawing.FontStyle = FontStyle.Regular
             If (Me.bt_FontBold.Checked) Then
                 fs = fs Or FontStyle.Bold
@@ -185,12 +189,13 @@ Friend Class frmDemo
             If (Me.bt_FontItalic.Checked) Then
                 fs = fs Or FontStyle.Italic
             End If
-            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, Convert.ToSingle(Me.cboFontSize.Text), fs)
+            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, fontSize, fs)
         End If
     End Sub
 
     Private Sub cboFontName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboFontName.SelectedIndexChanged
-        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Convert.ToSingle(Me.cboFontSize.Text) > 0) Then
+        Dim fontSize As Single
+        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Single.TryParse(Me.cboFontSize.Text, fontSize) AndAlso fontSize > 0) Then
             Dim fs As System.Drawing.FontStyle = FontStyle.Regular
             If (Me.bt_FontBold.Checked) Then
                 fs = fs Or FontStyle.Bold
@@ -198,12 +203,13 @@ Friend Class frmDemo
             If (Me.bt_FontItalic.Checked) Then
                 fs = fs Or FontStyle.Italic
             End If
-            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, Convert.ToSingle(Me.cboFontSize.Text), fs)
+            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, fontSize, fs)
         End If
     End Sub
 
     Private Sub cboFontName_TextChanged(sender As Object, e As EventArgs) Handles cboFontName.TextChanged
-        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Convert.ToSingle(Me.cboFontSize.Text) > 0) Then
+        Dim fontSize As Single
+        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Single.TryParse(Me.cboFontSize.Text, fontSize) AndAlso fontSize > 0) Then
             Dim fs As System.Drawing.FontStyle = FontStyle.Regular
             If (Me.bt_FontBold.Checked) Then
                 fs = fs Or FontStyle.Bold
@@ -211,7 +217,7 @@ Friend Class frmDemo
             If (Me.bt_FontItalic.Checked) Then
                 fs = fs Or FontStyle.Italic
             End If
-            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, Convert.ToSingle(Me.cboFontSize.Text), fs)
+            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, fontSize, fs)
         End If
     End Sub
 
@@ -236,7 +242,8 @@ Friend Class frmDemo
     ''' state.
     ''' </summary>
     Private Sub bt_FontBold_Click(sender As Object, e As EventArgs) Handles bt_FontBold.Click
-        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Convert.ToSingle(Me.cboFontSize.Text) > 0) Then
+        Dim fontSize As Single
+        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Single.TryParse(Me.cboFontSize.Text, fontSize) AndAlso fontSize > 0) Then
             Dim fs As System.Drawing.FontStyle = FontStyle.Regular
             If (Me.bt_FontBold.Checked) Then
                 fs = fs Or FontStyle.Bold
@@ -244,12 +251,13 @@ Friend Class frmDemo
             If (Me.bt_FontItalic.Checked) Then
                 fs = fs Or FontStyle.Italic
             End If
-            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, Convert.ToSingle(Me.cboFontSize.Text), fs)
+            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, fontSize, fs)
         End If
     End Sub
 
     Private Sub bt_FontItalic_Click(sender As Object, e As EventArgs) Handles bt_FontItalic.Click
-        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Convert.ToSingle(Me.cboFontSize.Text) > 0) Then
+        Dim fontSize As Single
+        If (Me.cboFontName.Text.Length > 0 AndAlso Me.cboFontSize.Text.Length > 0 AndAlso Single.TryParse(Me.cboFontSize.Text, fontSize) AndAlso fontSize > 0) Then
             Dim fs As System.Drawing.FontStyle = FontStyle.Regular
             If (Me.bt_FontBold.Checked) Then
                 fs = fs Or FontStyle.Bold
@@ -257,7 +265,7 @@ Friend Class frmDemo
             If (Me.bt_FontItalic.Checked) Then
                 fs = fs Or FontStyle.Italic
             End If
-            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, Convert.ToSingle(Me.cboFontSize.Text), fs)
+            Me.BarcodeView1.Font = New Font(Me.cboFontName.Text, fontSize, fs)
         End If
     End Sub
 

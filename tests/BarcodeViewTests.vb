@@ -82,6 +82,11 @@ Public Class BarcodeViewTests
         Assert.Equal(Demo.cboFontName.Text, Demo.BarcodeView1.Font.Name)
         Assert.True(Demo.BarcodeView1.Font.Bold)
         Assert.Equal(before, Png(Demo.BarcodeView1))
+        ' A size that doesn't read as a number leaves the font as it is.
+        Demo.cboFontSize.Text = "-"
+        Demo.bt_FontItalic.PerformClick()
+        Assert.Equal(10.0F, Demo.BarcodeView1.Font.Size)
+        Assert.False(Demo.BarcodeView1.Font.Italic)
     End Sub
 
     <Fact>
